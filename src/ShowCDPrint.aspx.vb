@@ -197,7 +197,7 @@ Partial Public Class ShowCDPrint
                         AddressVal += "-" + DT.Rows(0).Item("PinCode").ToString + "," + Chr(13) + Chr(10)
                     End If
                     If DT.Rows(0).Item("State").ToString <> "" Then
-                        AddressVal += DT.Rows(0).Item("State").ToString
+                        AddressVal += DT.Rows(0).Item("State").ToString + ","
                     End If
                     If Role = "Customer" Then
                         If DT.Rows(0).Item("CSTNumber").ToString <> "" Then
