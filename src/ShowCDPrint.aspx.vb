@@ -91,9 +91,9 @@ Partial Public Class ShowCDPrint
             Dim rptCDRemittance As New RCDPrint
             lblErrorMsg.Visible = False
             StoreCode = Me.ViewState("StoreCode")
-            If StoreCode = 0 Then
+            If StoreCode = 0 OrElse StoreCode <> Session("StoreCode") Then
                 Me.Result = "Session Expired. Login again"
-                Exit Sub
+                Throw New ApplicationException(Me.Result)
             End If
 
             '
@@ -252,6 +252,8 @@ Partial Public Class ShowCDPrint
                     End If
                     If StoreNode.Attributes("Address3").Value <> "" And StoreNode.Attributes("Pincode").Value <> "" Then
                         tSB.Append(StoreNode.Attributes("Address3").Value + "-" + StoreNode.Attributes("Pincode").Value + "." + Chr(13) + Chr(10))
+                    ElseIf StoreNode.Attributes("Address3").Value <> "" Or StoreNode.Attributes("Pincode").Value <> "" Then
+                        tSB.Append(StoreNode.Attributes("Address3").Value + StoreNode.Attributes("Pincode").Value + "." + Chr(13) + Chr(10))
                     End If
 
                     If StoreNode.Attributes("TINNumber").Value <> "" Then

@@ -3,21 +3,24 @@ Imports DevExpress.XtraReports.Web
 Imports Xunit
 
 ''' <summary>
-''' ShowCDPrint.aspx as the start command serves it with the sample database (SITE_URL, else http://127.0.0.1:8071/).
+''' ShowCDPrint.aspx as the start command serves it with the sample database (SITE_URL, else http://127.0.0.1:8071/),
+''' in a session signed in to a store through the sign-in stand-in.
 ''' </summary>
 Public Class ShowCDPrintTests
 
     Private Shared ReadOnly Site As String = If(Environment.GetEnvironmentVariable("SITE_URL"), "http://127.0.0.1:8071/")
 
-    Private Shared Function Page(ByVal Query As String) As String
+    Private Shared Function Page(ByVal SignedInStore As Integer, ByVal Query As String) As String
         Using Client As New WebClient With {.Encoding = System.Text.Encoding.UTF8}
+            Client.DownloadString(Site + "SignIn.axd?StoreCode=" & SignedInStore)
+            Client.Headers.Add(HttpRequestHeader.Cookie, Client.ResponseHeaders("Set-Cookie").Split(";"c)(0))
             Return WebUtility.HtmlDecode(Client.DownloadString(Site + "ShowCDPrint.aspx?Mode=CDPrint&PageName=CreditDebitEntry&" + Query))
         End Using
     End Function
 
     <Fact>
     Public Sub CustomerNotePrintsStoreHeadingPartyAndAmountWithoutCancelledSection()
-        Dim Html As String = Page("StoreCode=1&PrintRole=Customer&PrintNote=Credit&CCode=101&NoteNumber=1&NoteSeries=CN&NDate=2026-12-01&Status=Approved&CreditDebitStatus=Posted")
+        Dim Html As String = Page(1, "StoreCode=1&PrintRole=Customer&PrintNote=Credit&CCode=101&NoteNumber=1&NoteSeries=CN&NDate=2026-12-01&Status=Approved&CreditDebitStatus=Posted")
         Assert.Contains(">Fennoren Mart" + vbCrLf + "12 Harbour Road," + vbCrLf + "Marine Drive," + vbCrLf + "Kochi-682001." + vbCrLf +
                         "TIN Number : TIN-32110045" + vbCrLf + "CST Number : CST-5521" + vbCrLf + "Phone No : 0484-2371100<", Html)
         Assert.Contains(">Credit Note Posted<", Html)
@@ -37,7 +40,7 @@ Public Class ShowCDPrintTests
 
     <Fact>
     Public Sub CancelledSupplierNoteShowsWatermarkReasonAndWhoCancelled()
-        Dim Html As String = Page("StoreCode=1&PrintRole=Supplier&PrintNote=Debit&CCode=SUP-A1&NoteNumber=4&NoteSeries=SD&NDate=2026-12-04&Status=&CreditDebitStatus=Cancelled")
+        Dim Html As String = Page(1, "StoreCode=1&PrintRole=Supplier&PrintNote=Debit&CCode=SUP-A1&NoteNumber=4&NoteSeries=SD&NDate=2026-12-04&Status=&CreditDebitStatus=Cancelled")
         Assert.Contains("<div class=""watermark"">FENNOREN MART<", Html)
         Assert.Contains(">Cancelled Reason :  Entered twice<", Html)
         Assert.Contains(">Cancelled By :  manager<", Html)
@@ -47,7 +50,7 @@ Public Class ShowCDPrintTests
 
     <Fact>
     Public Sub PlainStoreAndOpenCustomerLeaveOutWhatIsNotSet()
-        Dim Html As String = Page("StoreCode=2&PrintRole=Customer&PrintNote=Credit&CCode=0&NoteNumber=5&NoteSeries=CN&NDate=2026-12-05&Status=&CreditDebitStatus=Posted")
+        Dim Html As String = Page(2, "StoreCode=2&PrintRole=Customer&PrintNote=Credit&CCode=0&NoteNumber=5&NoteSeries=CN&NDate=2026-12-05&Status=&CreditDebitStatus=Posted")
         Assert.Contains(">Fennoren Wholesale" + vbCrLf + "4 Market Street," + vbCrLf + "Thrissur-680001." + vbCrLf + "9847000002<", Html)
         Assert.Contains(">Meera Nair<", Html)
         Assert.Contains(">99.99<", Html)
@@ -59,10 +62,17 @@ Public Class ShowCDPrintTests
 
     <Fact>
     Public Sub StoreWhoseDetailsCannotBeReadShowsTheErrorAndNoReport()
-        Dim Html As String = Page("StoreCode=99&PrintRole=Customer&PrintNote=Credit&CCode=101&NoteNumber=1&NoteSeries=CN&NDate=2026-12-01&Status=&CreditDebitStatus=Posted")
+        Dim Html As String = Page(99, "StoreCode=99&PrintRole=Customer&PrintNote=Credit&CCode=101&NoteNumber=1&NoteSeries=CN&NDate=2026-12-01&Status=&CreditDebitStatus=Posted")
         Assert.Contains("<div id=""lblErrorMsg"">Store details not found-ssp_GetStoreDetails4PrintOut</div>", Html)
         Assert.DoesNotContain("class=""report""", Html)
         Assert.DoesNotContain("class=""toolbar""", Html)
+    End Sub
+
+    <Fact>
+    Public Sub NoteOfAStoreOtherThanTheSignedInOneIsRefused()
+        Dim Html As String = Page(1, "StoreCode=2&PrintRole=Customer&PrintNote=Credit&CCode=0&NoteNumber=5&NoteSeries=CN&NDate=2026-12-05&Status=&CreditDebitStatus=Posted")
+        Assert.Contains("<div id=""lblErrorMsg"">Session Expired. Login again</div>", Html)
+        Assert.DoesNotContain("Meera Nair", Html)
     End Sub
 
     Private Class PrintPage
