@@ -183,7 +183,7 @@ Partial Public Class ShowCDPrint
                         AddressVal = DT.Rows(0).Item("Address1").ToString + ","
                     End If
                     If DT.Rows(0).Item("Address2").ToString <> "" Then
-                        AddressVal += DT.Rows(0).Item("Address2").ToString + "," + Chr(13) + Chr(10)
+                        AddressVal += DT.Rows(0).Item("Address2").ToString + "," + vbCrLf
                     End If
                     If DT.Rows(0).Item("Address3").ToString <> "" Then
                         AddressVal += DT.Rows(0).Item("Address3").ToString + ","
@@ -194,7 +194,7 @@ Partial Public Class ShowCDPrint
                         AddressVal += DT.Rows(0).Item("City").ToString
                     End If
                     If DT.Rows(0).Item("PinCode").ToString <> "" Then
-                        AddressVal += "-" + DT.Rows(0).Item("PinCode").ToString + "," + Chr(13) + Chr(10)
+                        AddressVal += "-" + DT.Rows(0).Item("PinCode").ToString + "," + vbCrLf
                     End If
                     If DT.Rows(0).Item("State").ToString <> "" Then
                         AddressVal += DT.Rows(0).Item("State").ToString + ","
@@ -228,7 +228,7 @@ Partial Public Class ShowCDPrint
                     Else
                         rptCDRemittance.lblamtwords.Text = rptCDRemittance.lblamtwords.Text.Replace("Paise", "")
                     End If
-                    AddressVal += DT.Rows(0).Item("Country").ToString + Chr(13) + Chr(10)
+                    AddressVal += DT.Rows(0).Item("Country").ToString + vbCrLf
                     If DT.Rows(0).Item("Landline").ToString <> "" Then
                         PhoneVal = DT.Rows(0).Item("Landline").ToString
                     End If
@@ -243,25 +243,25 @@ Partial Public Class ShowCDPrint
                     Else
                         StoreFullName = StoreNode.Attributes("StoreName").Value
                     End If
-                    tSB.Append(StoreFullName + Chr(13) + Chr(10))
+                    tSB.Append(StoreFullName + vbCrLf)
                     If StoreNode.Attributes("Address1").Value <> "" Then
-                        tSB.Append(StoreNode.Attributes("Address1").Value + "," + Chr(13) + Chr(10))
+                        tSB.Append(StoreNode.Attributes("Address1").Value + "," + vbCrLf)
                     End If
                     If StoreNode.Attributes("Address2").Value <> "" Then
-                        tSB.Append(StoreNode.Attributes("Address2").Value + "," + Chr(13) + Chr(10))
+                        tSB.Append(StoreNode.Attributes("Address2").Value + "," + vbCrLf)
                     End If
                     If StoreNode.Attributes("Address3").Value <> "" And StoreNode.Attributes("Pincode").Value <> "" Then
-                        tSB.Append(StoreNode.Attributes("Address3").Value + "-" + StoreNode.Attributes("Pincode").Value + "." + Chr(13) + Chr(10))
+                        tSB.Append(StoreNode.Attributes("Address3").Value + "-" + StoreNode.Attributes("Pincode").Value + "." + vbCrLf)
                     ElseIf StoreNode.Attributes("Address3").Value <> "" Or StoreNode.Attributes("Pincode").Value <> "" Then
-                        tSB.Append(StoreNode.Attributes("Address3").Value + StoreNode.Attributes("Pincode").Value + "." + Chr(13) + Chr(10))
+                        tSB.Append(StoreNode.Attributes("Address3").Value + StoreNode.Attributes("Pincode").Value + "." + vbCrLf)
                     End If
 
                     If StoreNode.Attributes("TINNumber").Value <> "" Then
-                        tSB.Append("TIN Number : " + StoreNode.Attributes("TINNumber").Value + Chr(13) + Chr(10))
+                        tSB.Append("TIN Number : " + StoreNode.Attributes("TINNumber").Value + vbCrLf)
                     End If
 
                     If StoreNode.Attributes("CSTNumber").Value <> "" Then
-                        tSB.Append("CST Number : " + StoreNode.Attributes("CSTNumber").Value + Chr(13) + Chr(10))
+                        tSB.Append("CST Number : " + StoreNode.Attributes("CSTNumber").Value + vbCrLf)
                     End If
 
                     If StoreNode.Attributes("LandLine").Value <> "" Then
