@@ -88,7 +88,7 @@ Partial Public Class ShowCDPrint
                 Me.ViewState("NDate") = Request.QueryString("NDate")
                 Me.ViewState("Status") = Request.QueryString("Status")
             End If
-            Dim rptCDRemittance As New RCDPrint
+            Dim rptCDPrint As New RCDPrint
             lblErrorMsg.Visible = False
             StoreCode = Me.ViewState("StoreCode")
             If StoreCode = 0 OrElse StoreCode <> Session("StoreCode") Then
@@ -174,7 +174,7 @@ Partial Public Class ShowCDPrint
                 DT = New DataTable
                 Adp.Fill(DT)
                 If DT.Rows.Count > 0 Then
-                    rptCDRemittance.DataSource = DT
+                    rptCDPrint.DataSource = DT
                     Dim AddressVal As String = ""
                     Dim PhoneVal As String = ""
                     Dim StoreFullName As String = ""
@@ -201,32 +201,32 @@ Partial Public Class ShowCDPrint
                     End If
                     If Role = "Customer" Then
                         If DT.Rows(0).Item("CSTNumber").ToString <> "" Then
-                            rptCDRemittance.txtcstno.Text = DT.Rows(0).Item("CSTNumber").ToString
+                            rptCDPrint.txtcstno.Text = DT.Rows(0).Item("CSTNumber").ToString
                         Else
-                            rptCDRemittance.txtcstno.Visible = False
-                            rptCDRemittance.XrLabel7.Visible = False
+                            rptCDPrint.txtcstno.Visible = False
+                            rptCDPrint.XrLabel7.Visible = False
                         End If
 
                         If DT.Rows(0).Item("TINNumber").ToString <> "" Then
-                            rptCDRemittance.txttinno.Text = DT.Rows(0).Item("TINNumber").ToString
+                            rptCDPrint.txttinno.Text = DT.Rows(0).Item("TINNumber").ToString
                         Else
-                            rptCDRemittance.txttinno.Visible = False
-                            rptCDRemittance.XrLabel9.Visible = False
+                            rptCDPrint.txttinno.Visible = False
+                            rptCDPrint.XrLabel9.Visible = False
                         End If
                     End If
                     Amount = DT.Rows(0).Item("Amount").ToString
-                    rptCDRemittance.lblamtwords.Text = Helper.AmountInWords(Amount)
+                    rptCDPrint.lblamtwords.Text = Helper.AmountInWords(Amount)
                     If StoreNode.Attributes("CurrencyDescription").Value <> "" Then
                         CurrDesc = StoreNode.Attributes("CurrencyDescription").Value
-                        rptCDRemittance.lblamtwords.Text = rptCDRemittance.lblamtwords.Text.Replace("Rupees", CurrDesc)
+                        rptCDPrint.lblamtwords.Text = rptCDPrint.lblamtwords.Text.Replace("Rupees", CurrDesc)
                     Else
-                        rptCDRemittance.lblamtwords.Text = rptCDRemittance.lblamtwords.Text.Replace("Rupees", "")
+                        rptCDPrint.lblamtwords.Text = rptCDPrint.lblamtwords.Text.Replace("Rupees", "")
                     End If
                     If StoreNode.Attributes("SubCurrency").Value <> "" Then
                         SubCurr = StoreNode.Attributes("SubCurrency").Value
-                        rptCDRemittance.lblamtwords.Text = rptCDRemittance.lblamtwords.Text.Replace("Paise", SubCurr)
+                        rptCDPrint.lblamtwords.Text = rptCDPrint.lblamtwords.Text.Replace("Paise", SubCurr)
                     Else
-                        rptCDRemittance.lblamtwords.Text = rptCDRemittance.lblamtwords.Text.Replace("Paise", "")
+                        rptCDPrint.lblamtwords.Text = rptCDPrint.lblamtwords.Text.Replace("Paise", "")
                     End If
                     AddressVal += DT.Rows(0).Item("Country").ToString + vbCrLf
                     If DT.Rows(0).Item("Landline").ToString <> "" Then
@@ -275,48 +275,48 @@ Partial Public Class ShowCDPrint
                         If StoreBrand = 1 Then
                             Dim StoreBrandText As String = Helper.GetOptionValue(1, 119, StoreCode, Con, Nothing)
                             If StoreBrandText <> "" Then
-                                rptCDRemittance.Watermark.Text = StoreBrandText.ToUpper
-                                rptCDRemittance.Watermark.TextDirection = DevExpress.XtraPrinting.Drawing.DirectionMode.ForwardDiagonal
-                                rptCDRemittance.Watermark.ShowBehind = True
-                                rptCDRemittance.Watermark.TextTransparency = 2
-                                rptCDRemittance.Watermark.ForeColor = System.Drawing.Color.Red
+                                rptCDPrint.Watermark.Text = StoreBrandText.ToUpper
+                                rptCDPrint.Watermark.TextDirection = DevExpress.XtraPrinting.Drawing.DirectionMode.ForwardDiagonal
+                                rptCDPrint.Watermark.ShowBehind = True
+                                rptCDPrint.Watermark.TextTransparency = 2
+                                rptCDPrint.Watermark.ForeColor = System.Drawing.Color.Red
                             End If
                         End If
-                        rptCDRemittance.txtcancelledreason.Text = "Cancelled Reason :  " + DT.Rows(0).Item("CancelledReason").ToString
-                        rptCDRemittance.txtcancelledreason.ForeColor = System.Drawing.Color.Red
-                        rptCDRemittance.txtusercancelled.Text = "Cancelled By :  " + DT.Rows(0).Item("UserCancelled").ToString
+                        rptCDPrint.txtcancelledreason.Text = "Cancelled Reason :  " + DT.Rows(0).Item("CancelledReason").ToString
+                        rptCDPrint.txtcancelledreason.ForeColor = System.Drawing.Color.Red
+                        rptCDPrint.txtusercancelled.Text = "Cancelled By :  " + DT.Rows(0).Item("UserCancelled").ToString
                     Else
-                        rptCDRemittance.XrTable3.Dispose()
+                        rptCDPrint.XrTable3.Dispose()
                     End If
 
-                    rptCDRemittance.lblStoreName.Text = tSB.ToString
-                    rptCDRemittance.lblNoteMode.Text = Note + " Note " + CreditDebitStatus
-                    rptCDRemittance.lblCustomerName.DataBindings.Add("Text", DT, "CustomerName")
-                    rptCDRemittance.lblDate.DataBindings.Add("Text", DT, "Date")
-                    rptCDRemittance.lblNoteNumber.Text = NoteSeries + NoteNumber.ToString
-                    rptCDRemittance.lblAmount.DataBindings.Add("Text", DT, "Amount", Precision)
-                    rptCDRemittance.lblParticulars.DataBindings.Add("Text", DT, "Particulars")
-                    rptCDRemittance.lblAddress.Text = AddressVal
-                    rptCDRemittance.lblStatus.Text = Status
-                    If rptCDRemittance.lblStatus.Text <> "" Then
-                        rptCDRemittance.lblStatus.Visible = True
-                        rptCDRemittance.lblCCNStatus.Visible = True
-                        rptCDRemittance.lblStatus.Text = Status
+                    rptCDPrint.lblStoreName.Text = tSB.ToString
+                    rptCDPrint.lblNoteMode.Text = Note + " Note " + CreditDebitStatus
+                    rptCDPrint.lblCustomerName.DataBindings.Add("Text", DT, "CustomerName")
+                    rptCDPrint.lblDate.DataBindings.Add("Text", DT, "Date")
+                    rptCDPrint.lblNoteNumber.Text = NoteSeries + NoteNumber.ToString
+                    rptCDPrint.lblAmount.DataBindings.Add("Text", DT, "Amount", Precision)
+                    rptCDPrint.lblParticulars.DataBindings.Add("Text", DT, "Particulars")
+                    rptCDPrint.lblAddress.Text = AddressVal
+                    rptCDPrint.lblStatus.Text = Status
+                    If rptCDPrint.lblStatus.Text <> "" Then
+                        rptCDPrint.lblStatus.Visible = True
+                        rptCDPrint.lblCCNStatus.Visible = True
+                        rptCDPrint.lblStatus.Text = Status
                     Else
-                        rptCDRemittance.lblStatus.Visible = False
-                        rptCDRemittance.lblCCNStatus.Visible = False
+                        rptCDPrint.lblStatus.Visible = False
+                        rptCDPrint.lblCCNStatus.Visible = False
                     End If
                     If PhoneVal <> "" Then
-                        rptCDRemittance.lblContactNumber.Text = PhoneVal
+                        rptCDPrint.lblContactNumber.Text = PhoneVal
                     Else
-                        rptCDRemittance.lblCNumber.Visible = False
-                        rptCDRemittance.lblContactNumber.Visible = False
+                        rptCDPrint.lblCNumber.Visible = False
+                        rptCDPrint.lblContactNumber.Visible = False
                     End If
                 End If
             End If
             '========================================================================
-            rptViewer.Report = rptCDRemittance
-            rptCDRemittance.Visible = True
+            rptViewer.Report = rptCDPrint
+            rptCDPrint.Visible = True
         Catch ex As Exception
             lblErrorMsg.Visible = True
             rptViewer.Visible = False
