@@ -349,26 +349,26 @@ Partial Public Class ShowCDPrint
         End Try
     End Sub
 
-    Private Function BindSummary(ByVal Cell As XRTableCell, ByVal DataSet As System.Data.DataSet, ByVal DataMemeber As String) As XRSummary
-        Dim XRSummary As XRSummary
+    Private Function BindSummary(ByVal Cell As XRTableCell, ByVal DataSet As System.Data.DataSet, ByVal DataMember As String) As XRSummary
+        Dim Summary As XRSummary
         Try
             ' 
             ' Create the XRSummary object and format it as necessary.
             ' 
-            XRSummary = New XRSummary()
-            XRSummary.Func = SummaryFunc.Sum
-            XRSummary.Running = SummaryRunning.Group
-            XRSummary.FormatString = Precision     'Amount's Decimal value
+            Summary = New XRSummary()
+            Summary.Func = SummaryFunc.Sum
+            Summary.Running = SummaryRunning.Group
+            Summary.FormatString = Precision     'Amount's Decimal value
             ' 
             ' Bind the cell to the XRSummary object.
             ' 
             Cell.DataBindings.AddRange(New DevExpress.XtraReports.UI.XRBinding()  _
-                        {New DevExpress.XtraReports.UI.XRBinding("Text", DataSet, DataMemeber)})
-            CType(Cell, XRLabel).Summary = XRSummary
+                        {New DevExpress.XtraReports.UI.XRBinding("Text", DataSet, DataMember)})
+            Cell.Summary = Summary
         Catch ex As Exception
             Throw ex
         End Try
-        Return XRSummary
+        Return Summary
     End Function
 
 End Class
