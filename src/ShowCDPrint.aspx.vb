@@ -178,7 +178,6 @@ Partial Public Class ShowCDPrint
                     Dim AddressVal As String = ""
                     Dim PhoneVal As String = ""
                     Dim StoreFullName As String = ""
-                    Dim Amount As Object
                     If DT.Rows(0).Item("Address1").ToString <> "" Then
                         AddressVal = DT.Rows(0).Item("Address1").ToString + ","
                     End If
@@ -214,8 +213,7 @@ Partial Public Class ShowCDPrint
                             rptCDPrint.XrLabel9.Visible = False
                         End If
                     End If
-                    Amount = DT.Rows(0).Item("Amount").ToString
-                    rptCDPrint.lblamtwords.Text = Helper.AmountInWords(Amount)
+                    rptCDPrint.lblamtwords.Text = Helper.AmountInWords(DT.Rows(0).Item("Amount").ToString)
                     If StoreNode.Attributes("CurrencyDescription").Value <> "" Then
                         CurrDesc = StoreNode.Attributes("CurrencyDescription").Value
                         rptCDPrint.lblamtwords.Text = rptCDPrint.lblamtwords.Text.Replace("Rupees", CurrDesc)
